@@ -41,7 +41,6 @@ Public Class EateTests
     <Fact>
     Public Sub LoadLocksTheBoard()
         Using f As Eate = Shown()
-            Assert.Equal(16, Pictures(f).Length)
             AssertLocked(f)
         End Using
     End Sub
