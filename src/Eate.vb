@@ -370,7 +370,6 @@ L0:
             GoTo L0
         End If
 
-        Dim Ata As Integer
         Dim OA As Integer
         Dim WrkCo As Integer
         Dim Mitu As Integer
